@@ -163,20 +163,21 @@ Public Class Form1
             If Me.DataGridView1.Rows.Item(i).Cells(0).Value = Nothing Or Me.DataGridView1.Rows.Item(i).Cells(0).Value = "" Then licznik_pustych = licznik_pustych + 1
         Next
 
-        'srednia danej historycznej
-        For i = 0 To Me.DataGridView1.Rows.Count - 2 - licznik_pustych
-            srednia_danych = srednia_danych + Me.DataGridView1.Rows.Item(i).Cells(0).Value
-        Next
-        ' With no row holding both values, licznik_ipw is zero. These are Double divisions, so
-        ' they give NaN or infinity instead of throwing.
-        srednia_danych = srednia_danych / (licznik_ipw)
-        'srednia z prognoz wygasłych
         pustych = 0
         For i = 0 To Me.DataGridView1.Rows.Count - 2
             If Me.DataGridView1.Rows.Item(i).Cells(1).Value = Nothing Or Me.DataGridView1.Rows.Item(i).Cells(1).Value = "" Then
                 pustych = pustych + 1
             End If
         Next
+
+        'srednia danej historycznej
+        For i = pustych To Me.DataGridView1.Rows.Count - 2 - licznik_pustych
+            srednia_danych = srednia_danych + Me.DataGridView1.Rows.Item(i).Cells(0).Value
+        Next
+        ' With no row holding both values, licznik_ipw is zero. These are Double divisions, so
+        ' they give NaN or infinity instead of throwing.
+        srednia_danych = srednia_danych / (licznik_ipw)
+        'srednia z prognoz wygasłych
 
         ' This loop expects empty forecasts only at the top, where an indented paste leaves them,
         ' and empty actuals only at the bottom. Example: actuals sit in rows 0-5 and forecasts are

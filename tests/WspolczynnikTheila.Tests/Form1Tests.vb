@@ -55,6 +55,19 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
+    Public Sub Oblicz_z_wcieciem_prognoz_liczy_srednia_z_par()
+        okno.DataGridView1.Rows.Add("2")
+        okno.DataGridView1.Rows.Add("4", "3")
+        okno.DataGridView1.Rows.Add("6", "5")
+        okno.Button1.PerformClick()
+        Assert.Equal(5.0, CDbl(okno.srednia_danych.Text), 10)
+        Assert.Equal(4.0, CDbl(okno.srednia_prognoz.Text), 10)
+        Assert.Equal(1.0, CDbl(okno.ry.Text), 10)
+        Assert.Equal(2 / 52, CDbl(okno.Theil.Text), 10)
+        Assert.Equal(CDbl(okno.Theil.Text), CDbl(okno.wynik.Text), 10)
+    End Sub
+
+    <Fact>
     Public Sub Zeruj_bez_zachowania_czysci_tabele()
         Oblicz()
         okno.Button2.PerformClick()
