@@ -13,11 +13,14 @@ Public Class Form1
     ''' </summary>
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         ' Button1_Click switches row adding off; this switches it back on so data can be entered
-        ' again.
+        ' again. Row adding is off only while its sums row is there.
+        Dim sumy As Boolean = Not Me.DataGridView1.AllowUserToAddRows
         Me.DataGridView1.AllowUserToAddRows = True
         If Me.CheckBox1.Checked = True Then
             For i = 0 To Me.DataGridView1.Rows.Count - 1
                 Me.DataGridView1.Rows(i).Cells(1).Value = Nothing
+                ' Columns 2 to 6 exist only once Button1_Click has run.
+                If Me.DataGridView1.ColumnCount = 2 Then Continue For
                 Me.DataGridView1.Rows(i).Cells(2).Value = Nothing
                 Me.DataGridView1.Rows(i).Cells(3).Value = Nothing
                 Me.DataGridView1.Rows(i).Cells(4).Value = Nothing
@@ -25,9 +28,9 @@ Public Class Form1
                 Me.DataGridView1.Rows(i).Cells(6).Value = Nothing
             Next
 
-            ' Expects the sums row from Button1_Click to sit directly above the new-row
-            ' placeholder that was just restored.
-            Me.DataGridView1.Rows.RemoveAt(DataGridView1.Rows.Count - 2)
+            ' The sums row from Button1_Click sits directly above the new-row placeholder that was
+            ' just restored.
+            If sumy Then Me.DataGridView1.Rows.RemoveAt(DataGridView1.Rows.Count - 2)
         Else
             Me.DataGridView1.Rows.Clear()
         End If
@@ -67,6 +70,9 @@ Public Class Form1
         Dim sumaS1 As Double
         Dim suma_3 As Double
         Dim wynik As Double
+        ' Row adding still off means a run without a reset left its sums row last; it goes, so
+        ' that it counts as no data row below.
+        If Me.DataGridView1.AllowUserToAddRows = False Then Me.DataGridView1.Rows.RemoveAt(Me.DataGridView1.Rows.Count - 1)
         'nie pozwala na dodanie rzedow w tabeli
         Me.DataGridView1.AllowUserToAddRows = False
         'dodanie kolumn

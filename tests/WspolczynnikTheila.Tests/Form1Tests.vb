@@ -52,6 +52,10 @@ Public Class Form1Tests
         Assert.Equal(2.0, CDbl(sumy.Cells(2).Value))
         Assert.Equal(20.0, CDbl(sumy.Cells(3).Value))
         Assert.Equal(2.0, CDbl(sumy.Cells(6).Value))
+        okno.Button1.PerformClick()
+        Assert.Equal(3, okno.DataGridView1.Rows.Count)
+        Assert.Equal(2.0, CDbl(okno.srednia_prognoz.Text), 10)
+        Assert.Equal(0.1, CDbl(okno.Theil.Text), 10)
     End Sub
 
     <Fact>
@@ -88,6 +92,19 @@ Public Class Form1Tests
         Assert.Null(wiersze(1).Cells(1).Value)
         Assert.Null(wiersze(1).Cells(6).Value)
         Assert.Equal("00,00", okno.proctheil1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Zeruj_z_zachowaniem_przed_obliczeniem_zostawia_dane()
+        okno.DataGridView1.Rows.Add("2", "1")
+        okno.DataGridView1.Rows.Add("4", "3")
+        okno.CheckBox1.Checked = True
+        okno.Button2.PerformClick()
+        okno.Button2.PerformClick()
+        Dim wiersze = okno.DataGridView1.Rows
+        Assert.Equal(3, wiersze.Count)
+        Assert.Equal("4", wiersze(1).Cells(0).Value)
+        Assert.Null(wiersze(1).Cells(1).Value)
     End Sub
 
     <Fact>
