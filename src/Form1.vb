@@ -6,6 +6,7 @@ Imports System.Runtime.InteropServices
 ''' </summary>
 Public Class Form1
     Private wciecie As Integer = 0
+    Private menu_kontekstowe As ContextMenuStrip
 
     ''' <summary>
     ''' Resets the grid and every result label. With CheckBox1 checked, only column 0 survives;
@@ -441,10 +442,12 @@ DoMyStuffIfNumeric:
  ByVal e As System.Windows.Forms.MouseEventArgs) _
  Handles DataGridView1.MouseUp
 
-        ' Only a right click opens the menu. A new menu is built on each click, and the Tag of
-        ' each item picks the action in menuChoice.
+        ' Only a right click opens the menu. A new menu is built on each click, the previous one
+        ' is disposed, and the Tag of each item picks the action in menuChoice.
         If e.Button <> MouseButtons.Right Then Exit Sub
         Dim mnu As New ContextMenuStrip ' tworzenie nowej zmiennej oznaczającej menu kontekstowe
+        If menu_kontekstowe IsNot Nothing Then menu_kontekstowe.Dispose()
+        menu_kontekstowe = mnu
         Dim tsi As ToolStripItem ' tworzenie zmiennej z pozycją w meni
         'dodanie
         tsi = mnu.Items.Add("Wklej") 'dodanie do menu liste pozycji
