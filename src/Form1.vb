@@ -14,7 +14,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         ' Button1_Click switches row adding off; this switches it back on so data can be entered
-        ' again. Row adding is off only while its sums row is there.
+        ' again. Row adding is off only while Button1_Click's sums row is there.
         Dim sumy As Boolean = Not Me.DataGridView1.AllowUserToAddRows
         Me.DataGridView1.AllowUserToAddRows = True
         If Me.CheckBox1.Checked = True Then
