@@ -338,22 +338,22 @@ Public Class Form1
         line = excelData.Split({System.Environment.NewLine}, StringSplitOptions.None) 'rozdzielenie danych z nowych linii
 
 DoMyStuffIfNumeric:
-        Dim critics As String
+        Dim komorka As String
 
         ' Cancel returns an empty string, which fails IsNumeric, so the GoTo shows the prompt
         ' again until a number is entered. A number between 0 and 2 other than 0, 1 or 2 passes
         ' the check but matches no branch, so nothing is inserted.
-        critics = InputBox("W którą kolumnę chcesz wstawić nowe dane? " + vbCrLf + "0-pierwsza kolumna z lewej" + vbCrLf + "1-druga kolumna z lewej" + vbCrLf + "2-dwie kolumny." + vbCrLf)
+        komorka = InputBox("W którą kolumnę chcesz wstawić nowe dane? " + vbCrLf + "0-pierwsza kolumna z lewej" + vbCrLf + "1-druga kolumna z lewej" + vbCrLf + "2-dwie kolumny." + vbCrLf)
 
-        If IsNumeric(critics) = True Then
+        If IsNumeric(komorka) = True Then
 
-            If critics <> "" And CDbl(critics) >= 0 And CDbl(critics) <= 2 Then
+            If komorka <> "" And CDbl(komorka) >= 0 And CDbl(komorka) <= 2 Then
                 Dim test As Integer
                 Dim lista As List(Of Double)
                 lista = New List(Of Double)
 
-                If CDbl(critics) = 0 Then
-                    test = Convert.ToInt32(critics)
+                If CDbl(komorka) = 0 Then
+                    test = Convert.ToInt32(komorka)
                     For i = 0 To line.Length - 1
                         If line(i) <> "" Then
                             ' While the new-row placeholder is on, real rows are 0 to Count - 2.
@@ -367,7 +367,7 @@ DoMyStuffIfNumeric:
                         End If
                     Next
 
-                ElseIf CDbl(critics) = 1 Then
+                ElseIf CDbl(komorka) = 1 Then
                     Dim wcięcie As String
 
                     ' Line i goes to row i + indent; an indent of 3 puts the first forecast in row
@@ -388,7 +388,7 @@ DoMyStuffIfNumeric:
                         End If
                     Next
 
-                    test = Convert.ToInt32(critics)
+                    test = Convert.ToInt32(komorka)
                     For i = 0 To line.Length - 1
                         If line(i) <> "" Then
 
@@ -402,9 +402,9 @@ DoMyStuffIfNumeric:
 
 
                     Next
-                ElseIf CDbl(critics) = 2 Then
+                ElseIf CDbl(komorka) = 2 Then
                     Dim kolumny As Integer
-                    kolumny = Convert.ToInt32(critics)
+                    kolumny = Convert.ToInt32(komorka)
                     For i = 0 To line.Length - 1
                         If line(i) <> "" Then
                             Dim data As String()
