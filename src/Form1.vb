@@ -463,7 +463,7 @@ DoMyStuffIfNumeric:
 
     ''' <summary>
     ''' Case 1 pastes like the drop handler but asks for a separator first. The Ctrl+V branch in
-    ''' dgv_dane_KeyUp repeats the same steps, so a change here belongs there too.
+    ''' DataGridView1_KeyUp repeats the same steps, so a change here belongs there too.
     ''' </summary>
     Private Sub menuChoice(sender As Object, e As EventArgs)
         ' klikniecia pozycji w menu
@@ -587,7 +587,7 @@ DoMyStuffIfNumeric:
     ''' ModifierKeys must equal Control exactly, so Ctrl+Shift combinations are ignored. Ctrl+X is
     ''' matched and left without action.
     ''' </summary>
-    Private Sub dgv_dane_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyUp
+    Private Sub DataGridView1_KeyUp(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles DataGridView1.KeyUp
         ' wklejanie
 
         If Control.ModifierKeys = Keys.Control Then
