@@ -337,7 +337,7 @@ Public Class Form1
         ' A trailing line break leaves an empty last item, which the empty-line checks below skip.
         line = excelData.Split({System.Environment.NewLine}, StringSplitOptions.None) 'rozdzielenie danych z nowych linii
 
-DoMyStuffIfNumeric:
+pytanie_o_kolumne:
         Dim komorka As String
 
         ' Cancel returns an empty string, which fails IsNumeric, so the GoTo shows the prompt
@@ -426,10 +426,10 @@ DoMyStuffIfNumeric:
                     Next
                 End If
             Else
-                GoTo DoMyStuffIfNumeric
+                GoTo pytanie_o_kolumne
             End If
         Else
-            GoTo DoMyStuffIfNumeric
+            GoTo pytanie_o_kolumne
         End If
 
 
@@ -486,7 +486,7 @@ DoMyStuffIfNumeric:
                     End If
 
                     Dim komorka As String
-DoMyStuffIfNumeric:
+pytanie_o_kolumne:
                     komorka = InputBox("W którą kolumnę chcesz wstawić nowe dane? " + vbCrLf + "0-pierwsza kolumna z lewej" + vbCrLf + "1-druga kolumna z lewej" + vbCrLf + "2-dwie kolumny." + vbCrLf)
 
                     If IsNumeric(komorka) = True Then
@@ -567,10 +567,10 @@ DoMyStuffIfNumeric:
                                 Next
                             End If
                         Else
-                            GoTo DoMyStuffIfNumeric
+                            GoTo pytanie_o_kolumne
                         End If
                     Else
-                        GoTo DoMyStuffIfNumeric
+                        GoTo pytanie_o_kolumne
                     End If
                 End If
 
@@ -625,7 +625,7 @@ DoMyStuffIfNumeric:
                         End If
 
                         Dim komorka As String
-DoMyStuffIfNumeric:
+pytanie_o_kolumne:
                         komorka = InputBox("W którą kolumnę chcesz wstawić nowe dane? " + vbCrLf + "0-pierwsza kolumna z lewej" + vbCrLf + "1-druga kolumna z lewej" + vbCrLf + "2-dwie kolumny." + vbCrLf)
 
                         If IsNumeric(komorka) = True Then
@@ -706,10 +706,10 @@ DoMyStuffIfNumeric:
                                     Next
                                 End If
                             Else
-                                GoTo DoMyStuffIfNumeric
+                                GoTo pytanie_o_kolumne
                             End If
                         Else
-                            GoTo DoMyStuffIfNumeric
+                            GoTo pytanie_o_kolumne
                         End If
                     End If
                     Exit Select
