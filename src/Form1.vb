@@ -5,7 +5,6 @@ Imports System.Runtime.InteropServices
 ''' saved model.
 ''' </summary>
 Public Class Form1
-    Private wciecie As Integer = 0
     Private menu_kontekstowe As ContextMenuStrip
 
     ''' <summary>
@@ -318,7 +317,6 @@ Public Class Form1
     ByVal e As System.Windows.Forms.DragEventArgs) _
     Handles DataGridView1.DragEnter
 
-        Dim formaty() As String = e.Data.GetFormats
         ' Only text drops are accepted.
         If e.Data.GetDataPresent("Text") Then
             e.Effect = DragDropEffects.Copy
@@ -349,8 +347,6 @@ pytanie_o_kolumne:
 
             If komorka <> "" And CDbl(komorka) >= 0 And CDbl(komorka) <= 2 Then
                 Dim test As Integer
-                Dim lista As List(Of Double)
-                lista = New List(Of Double)
 
                 If CDbl(komorka) = 0 Then
                     test = Convert.ToInt32(komorka)
@@ -403,8 +399,6 @@ pytanie_o_kolumne:
 
                     Next
                 ElseIf CDbl(komorka) = 2 Then
-                    Dim kolumny As Integer
-                    kolumny = Convert.ToInt32(komorka)
                     For i = 0 To line.Length - 1
                         If line(i) <> "" Then
                             Dim data As String()
@@ -493,8 +487,6 @@ pytanie_o_kolumne:
 
                         If (komorka <> "") And (CDbl(komorka) >= 0) And (CDbl(komorka) <= 2) Then
                             Dim test As Integer 'zmienna testowa do wstawienia danych w odpowiednią kolumne
-                            Dim lista As List(Of Double)
-                            lista = New List(Of Double)
 
                             If (CDbl(komorka) = 0) Then
                                 test = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
@@ -546,8 +538,6 @@ pytanie_o_kolumne:
 
                             ElseIf CDbl(komorka) = 2 Then
                                 'wklejanie danych do dwóch kolumn dgv
-                                Dim kolumny As Integer
-                                kolumny = Convert.ToInt32(komorka)
                                 For i = 0 To line.Length - 1
                                     If (line(i) <> "") Then
                                         Dim data As String() 'zmienna przechowująca dane z jednej linii.
@@ -632,8 +622,6 @@ pytanie_o_kolumne:
 
                             If (komorka <> "") And (CDbl(komorka) >= 0) And (CDbl(komorka) <= 2) Then
                                 Dim test As Integer 'zmienna testowa do wstawienia danych w odpowiednią kolumne
-                                Dim lista As List(Of Double)
-                                lista = New List(Of Double)
 
                                 If (CDbl(komorka) = 0) Then
                                     test = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
@@ -685,8 +673,6 @@ pytanie_o_kolumne:
 
                                 ElseIf CDbl(komorka) = 2 Then
                                     'wklejanie danych do dwóch kolumn dgv
-                                    Dim kolumny As Integer
-                                    kolumny = Convert.ToInt32(komorka)
                                     For i = 0 To line.Length - 1
                                         If (line(i) <> "") Then
                                             Dim data As String() 'zmienna przechowująca dane z jednej linii.
