@@ -346,19 +346,19 @@ pytanie_o_kolumne:
         If IsNumeric(komorka) = True Then
 
             If komorka <> "" And CDbl(komorka) >= 0 And CDbl(komorka) <= 2 Then
-                Dim test As Integer
+                Dim kolumna As Integer
 
                 If CDbl(komorka) = 0 Then
-                    test = Convert.ToInt32(komorka)
+                    kolumna = Convert.ToInt32(komorka)
                     For i = 0 To line.Length - 1
                         If line(i) <> "" Then
                             ' While the new-row placeholder is on, real rows are 0 to Count - 2.
                             ' Rows.Add inserts before the placeholder, so line i gets its own row.
                             If DataGridView1.Rows.Count - 2 < i Then
                                 DataGridView1.Rows.Add()
-                                DataGridView1.Rows(i).Cells(test).Value = line(i)
+                                DataGridView1.Rows(i).Cells(kolumna).Value = line(i)
                             Else
-                                DataGridView1.Rows(i).Cells(test).Value = line(i)
+                                DataGridView1.Rows(i).Cells(kolumna).Value = line(i)
                             End If
                         End If
                     Next
@@ -384,15 +384,15 @@ pytanie_o_kolumne:
                         End If
                     Next
 
-                    test = Convert.ToInt32(komorka)
+                    kolumna = Convert.ToInt32(komorka)
                     For i = 0 To line.Length - 1
                         If line(i) <> "" Then
 
                             If DataGridView1.Rows.Count - 2 < i + CDbl(wcięcie) Then 'jesli w datagridzie brakuje wiersza to dodaje 
                                 DataGridView1.Rows.Add()
-                                DataGridView1.Rows(i + CDbl(wcięcie)).Cells(test).Value = line(i)
+                                DataGridView1.Rows(i + CDbl(wcięcie)).Cells(kolumna).Value = line(i)
                             Else
-                                DataGridView1.Rows(i + CDbl(wcięcie)).Cells(test).Value = line(i)
+                                DataGridView1.Rows(i + CDbl(wcięcie)).Cells(kolumna).Value = line(i)
                             End If
                         End If
 
@@ -486,17 +486,17 @@ pytanie_o_kolumne:
                     If IsNumeric(komorka) = True Then
 
                         If (komorka <> "") And (CDbl(komorka) >= 0) And (CDbl(komorka) <= 2) Then
-                            Dim test As Integer 'zmienna testowa do wstawienia danych w odpowiednią kolumne
+                            Dim kolumna As Integer 'zmienna do wstawienia danych w odpowiednią kolumne
 
                             If (CDbl(komorka) = 0) Then
-                                test = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
+                                kolumna = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
                                 For i = 0 To line.Length - 1
                                     If (line(i) <> "") Then
                                         If DataGridView1.Rows.Count - 2 < i Then
                                             DataGridView1.Rows.Add()
-                                            DataGridView1.Rows(i).Cells(test).Value = line(i)
+                                            DataGridView1.Rows(i).Cells(kolumna).Value = line(i)
                                         Else
-                                            DataGridView1.Rows(i).Cells(test).Value = line(i)
+                                            DataGridView1.Rows(i).Cells(kolumna).Value = line(i)
                                         End If
                                     End If
                                 Next
@@ -519,16 +519,16 @@ pytanie_o_kolumne:
                                     End If
                                 Next
 
-                                test = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
+                                kolumna = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
                                 For i = 0 To line.Length - 1
                                     If (line(i) <> "") Then
 
                                         If DataGridView1.Rows.Count - 2 < i + CDbl(wcięcie) Then 'jesli w datagridzie brakuje wiersza to dodaje 
                                             DataGridView1.Rows.Add()
-                                            DataGridView1.Rows(i + CDbl(wcięcie)).Cells(test).Value = line(i)
+                                            DataGridView1.Rows(i + CDbl(wcięcie)).Cells(kolumna).Value = line(i)
 
                                         Else
-                                            DataGridView1.Rows(i + CDbl(wcięcie)).Cells(test).Value = line(i)
+                                            DataGridView1.Rows(i + CDbl(wcięcie)).Cells(kolumna).Value = line(i)
 
                                         End If
 
@@ -621,17 +621,17 @@ pytanie_o_kolumne:
                         If IsNumeric(komorka) = True Then
 
                             If (komorka <> "") And (CDbl(komorka) >= 0) And (CDbl(komorka) <= 2) Then
-                                Dim test As Integer 'zmienna testowa do wstawienia danych w odpowiednią kolumne
+                                Dim kolumna As Integer 'zmienna do wstawienia danych w odpowiednią kolumne
 
                                 If (CDbl(komorka) = 0) Then
-                                    test = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
+                                    kolumna = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
                                     For i = 0 To line.Length - 1
                                         If (line(i) <> "") Then
                                             If DataGridView1.Rows.Count - 2 < i Then
                                                 DataGridView1.Rows.Add()
-                                                DataGridView1.Rows(i).Cells(test).Value = line(i)
+                                                DataGridView1.Rows(i).Cells(kolumna).Value = line(i)
                                             Else
-                                                DataGridView1.Rows(i).Cells(test).Value = line(i)
+                                                DataGridView1.Rows(i).Cells(kolumna).Value = line(i)
                                             End If
                                         End If
                                     Next
@@ -654,16 +654,16 @@ pytanie_o_kolumne:
                                         End If
                                     Next
 
-                                    test = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
+                                    kolumna = Convert.ToInt32(komorka) 'wklejanie danych do pierwszej kolumny dgv
                                     For i = 0 To line.Length - 1
                                         If (line(i) <> "") Then
 
                                             If DataGridView1.Rows.Count - 2 < i + CDbl(wcięcie) Then 'jesli w datagridzie brakuje wiersza to dodaje 
                                                 DataGridView1.Rows.Add()
-                                                DataGridView1.Rows(i + CDbl(wcięcie)).Cells(test).Value = line(i)
+                                                DataGridView1.Rows(i + CDbl(wcięcie)).Cells(kolumna).Value = line(i)
 
                                             Else
-                                                DataGridView1.Rows(i + CDbl(wcięcie)).Cells(test).Value = line(i)
+                                                DataGridView1.Rows(i + CDbl(wcięcie)).Cells(kolumna).Value = line(i)
 
                                             End If
 
