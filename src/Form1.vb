@@ -472,11 +472,10 @@ pytanie_o_kolumne:
                     ' rows. The two-column choice still splits each item on tabs.
                     Dim separatorChar = InputBox("Wprowadź znak separatora. (pozostawienie pustego pola oznacza użycie tabulatora)") 'ustawienie separatora znaków
                     Dim line() As String 'tablica przechowująca poszczególne dane z linii
-                    'rzutowanie obiektu lub zmiennej do określonego typu
                     If separatorChar = "" Then
-                        line = CStr(excelData).Split({System.Environment.NewLine}, StringSplitOptions.None) 'rozdzielenie danych z nowych linii
+                        line = excelData.Split({System.Environment.NewLine}, StringSplitOptions.None) 'rozdzielenie danych z nowych linii
                     Else
-                        line = CStr(excelData).Split({separatorChar}, StringSplitOptions.None) 'rozdzielenie danych separadem
+                        line = excelData.Split({separatorChar}, StringSplitOptions.None) 'rozdzielenie danych separadem
                     End If
 
                     Dim komorka As String
@@ -607,11 +606,10 @@ pytanie_o_kolumne:
                         excelData = Clipboard.GetText 'skopiowanie danych z clipboard
                         Dim separatorChar = InputBox("Wprowadź znak separatora. (pozostawienie pustego pola oznacza użycie tabulatora)") 'ustawienie separatora znaków
                         Dim line() As String 'tablica przechowująca poszczególne dane z linii
-                        'rzutowanie obiektu lub zmiennej do określonego typu
                         If separatorChar = "" Then
-                            line = CStr(excelData).Split({System.Environment.NewLine}, StringSplitOptions.None) 'rozdzielenie danych z nowych linii
+                            line = excelData.Split({System.Environment.NewLine}, StringSplitOptions.None) 'rozdzielenie danych z nowych linii
                         Else
-                            line = CStr(excelData).Split({separatorChar}, StringSplitOptions.None) 'rozdzielenie danych separadem
+                            line = excelData.Split({separatorChar}, StringSplitOptions.None) 'rozdzielenie danych separadem
                         End If
 
                         Dim komorka As String
