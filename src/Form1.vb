@@ -182,7 +182,7 @@ Public Class Form1
         Next
         ' With no row holding both values, licznik_ipw is zero. These are Double divisions, so
         ' they give NaN or infinity instead of throwing.
-        srednia_danych = srednia_danych / (licznik_ipw)
+        srednia_danych = srednia_danych / licznik_ipw
         'srednia z prognoz wygasłych
 
         ' This loop expects empty forecasts only at the top, where an indented paste leaves them,
@@ -195,7 +195,7 @@ Public Class Form1
             ' Sky blue marks the forecasts that entered the mean.
             Me.DataGridView1.Rows(i).Cells(1).Style.BackColor = Color.SkyBlue
         Next
-        srednia_prognoz_wyg = srednia_prognoz_wyg / (licznik_ipw)
+        srednia_prognoz_wyg = srednia_prognoz_wyg / licznik_ipw
 
         Me.srednia_prognoz.Text = srednia_prognoz_wyg
         Me.srednia_danych.Text = srednia_danych
@@ -235,9 +235,9 @@ Public Class Form1
         'Theil
         Me.Theil.Text = suma_1 / suma_2
         'licznik 1.)
-        skladnik1 = licznik_ipw * ((((srednia_danych) - (srednia_prognoz_wyg))) ^ 2) / suma_2
+        skladnik1 = licznik_ipw * ((srednia_danych - srednia_prognoz_wyg) ^ 2) / suma_2
         ' Bias part: I1^2 = n(mean of actuals - mean of forecasts)^2 / sum of yt^2.
-        Me.theil1.Text = licznik_ipw * ((((srednia_danych) - (srednia_prognoz_wyg))) ^ 2) / suma_2
+        Me.theil1.Text = licznik_ipw * ((srednia_danych - srednia_prognoz_wyg) ^ 2) / suma_2
 
         'licznik 2.) SD
         Me.s_bezdaszka.Text = Math.Sqrt(suma_3 / licznik_ipw)
